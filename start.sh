@@ -10,6 +10,7 @@ SITE_ROOT=$(realpath "${SITE_ROOT:-src}")
 
 if [ ! -f src/bin/App.dll ] || [ -n "$(find src stubs -path '*/obj' -prune -o \( -name '*.vb' -o -name '*.vbproj' \) -newer src/bin/App.dll -print)" ]; then
     dotnet build src/App.vbproj
+    touch src/bin/App.dll
 fi
 
 if [ ! -f "$SITE_ROOT/App_Data/app.db" ]; then

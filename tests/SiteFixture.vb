@@ -5,6 +5,9 @@ Imports System.Net.Http
 Imports System.Net.Sockets
 Imports System.Text.RegularExpressions
 
+' The tests share each site's database and files, so they run one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts a fresh copy of the site with start.sh, with a fresh database, on free ports of
 ''' 127.0.0.1, and stops it at the end. Also reads and sets the site's database and files.

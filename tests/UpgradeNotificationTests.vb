@@ -95,7 +95,13 @@ Public Class UpgradeNotificationTests
 
     <Fact>
     Public Sub Agreement_TickingEnablesStartAndUntickingDisablesIt()
-        Dim fields As Dictionary(Of String, String) = SiteFixture.HiddenFields(Html(GetPage("?OldBuildNo=8300")))
+        Dim page As String = Html(GetPage("?OldBuildNo=8300"))
+        Dim fields As Dictionary(Of String, String) = SiteFixture.HiddenFields(page)
+        Dim scripts = Text.RegularExpressions.Regex.Matches(page, "src=""(/ScriptResource\.axd[^""]+)""")
+        Assert.NotEmpty(scripts)
+        For Each script As Text.RegularExpressions.Match In scripts
+            Assert.Equal(HttpStatusCode.OK, _client.GetAsync(WebUtility.HtmlDecode(script.Groups(1).Value)).Result.StatusCode)
+        Next
 
         Dim ticked As Dictionary(Of String, String) = SiteFixture.ParseDelta(Html(PostBack(fields, "IAgreeCheckbox", True, True)), fields)
         Assert.Equal("<a id=""StartButton"" class=""stLink2"" OnClick="""" href=""javascript:__doPostBack(&#39;StartButton&#39;,&#39;&#39;)"" style=""margin-right: 20px;"">Start Passwordstate</a>",
