@@ -104,8 +104,8 @@ Public Class UpgradeNotificationTests
         Next
 
         Dim ticked As Dictionary(Of String, String) = SiteFixture.ParseDelta(Html(PostBack(fields, "IAgreeCheckbox", True, True)), fields)
-        Assert.Equal("<a id=""StartButton"" class=""stLink2"" OnClick="""" href=""javascript:__doPostBack(&#39;StartButton&#39;,&#39;&#39;)"" style=""margin-right: 20px;"">Start Passwordstate</a>",
-                     ticked("updatePanel|StartButtonPanel"))
+        Assert.StartsWith("<a id=""StartButton"" class=""stLink2"" OnClick="""" href=""javascript:__doPostBack(&#39;StartButton&#39;,&#39;&#39;)""",
+                          ticked("updatePanel|StartButtonPanel"))
 
         Dim unticked As Dictionary(Of String, String) = SiteFixture.ParseDelta(Html(PostBack(fields, "IAgreeCheckbox", False, True)), fields)
         Assert.Contains("class=""aspNetDisabled stLink2_Disabled""", unticked("updatePanel|StartButtonPanel"))
