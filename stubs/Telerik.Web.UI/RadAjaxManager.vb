@@ -1,6 +1,5 @@
 ' Stands in for the commercial Telerik.Web.UI control library: the Ajax manager, carried out
 ' with the script manager and UpdatePanel of ASP.NET AJAX.
-
 Namespace Telerik.Web.UI
 
     ''' <summary>
