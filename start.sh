@@ -23,7 +23,9 @@ sed -e "s|@RUN_DIR@|$RUN_DIR|g" -e "s|@PORT@|$PORT|g" -e "s|@FCGI_PORT@|$FCGI_PO
 
 trap 'kill $(jobs -p) 2>/dev/null; wait; rm -rf "$RUN_DIR"' EXIT
 trap 'exit 0' INT TERM
-MONO_IOMAP=all fastcgi-mono-server4 --applications=/:"$SITE_ROOT" --socket=tcp:127.0.0.1:"$FCGI_PORT" &
+# Without file watching, Mono does not unload the application in the middle of the request whose
+# old-build cleanup deletes dlls from bin; IIS lets that request finish.
+MONO_IOMAP=all MONO_MANAGED_WATCHER=disabled fastcgi-mono-server4 --applications=/:"$SITE_ROOT" --socket=tcp:127.0.0.1:"$FCGI_PORT" &
 nginx -e "$RUN_DIR/error.log" -c "$RUN_DIR/nginx.conf" -g 'daemon off;' &
 echo "Serving http://127.0.0.1:$PORT/upgrades/upgradenotification.aspx?OldBuildNo=8300"
 wait -n

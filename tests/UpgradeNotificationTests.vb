@@ -75,6 +75,9 @@ Public Class UpgradeNotificationTests
         Directory.CreateDirectory(_site.SitePath("images"))
         File.WriteAllText(_site.SitePath("images/folder.png"), "old")
         Directory.CreateDirectory(_site.SitePath("passwords/browser"))
+        File.WriteAllText(_site.SitePath("bin/App_Web_viewpassword.aspx.408d15b8.dll"), "old")
+        ' Lets a Mono that watches bin restart the site for the new dll before the page is asked for.
+        Threading.Thread.Sleep(2000)
 
         Dim response As HttpResponseMessage = GetPage("?OldBuildNo=8300")
 
@@ -85,6 +88,7 @@ Public Class UpgradeNotificationTests
         AssertHousekeepingDone()
         Assert.False(File.Exists(_site.SitePath("images/folder.png")))
         Assert.False(Directory.Exists(_site.SitePath("passwords/browser")))
+        Assert.False(File.Exists(_site.SitePath("bin/App_Web_viewpassword.aspx.408d15b8.dll")))
     End Sub
 
     <Fact>
