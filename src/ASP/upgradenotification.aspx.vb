@@ -247,23 +247,17 @@ Namespace ASP
             Dim ctrl As System.Web.UI.HtmlControls.HtmlHead = New System.Web.UI.HtmlControls.HtmlHead("head")
             Me.Head1 = ctrl
             ctrl.ID = "Head1"
-            Dim iconLink As System.Web.UI.HtmlControls.HtmlLink = Me.__BuildControl__control3()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
             ' AddParsedSubObject appends to the end of the child list. Reordering these calls
             ' reorders the head markup.
-            parser.AddParsedSubObject(iconLink)
-            Dim styleLink As System.Web.UI.HtmlControls.HtmlLink = Me.__BuildControl__control4()
-            parser.AddParsedSubObject(styleLink)
-            Dim scriptLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control5()
-            parser.AddParsedSubObject(scriptLiteral)
-            Dim title As System.Web.UI.HtmlControls.HtmlTitle = Me.__BuildControl__control6()
-            parser.AddParsedSubObject(title)
-            Dim headLiteral As System.Web.UI.WebControls.Literal = Me.__BuildControllitHead()
-            parser.AddParsedSubObject(headLiteral)
-            Dim styleLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control7()
+            parser.AddParsedSubObject(Me.__BuildControl__control3())
+            parser.AddParsedSubObject(Me.__BuildControl__control4())
+            parser.AddParsedSubObject(Me.__BuildControl__control5())
+            parser.AddParsedSubObject(Me.__BuildControl__control6())
+            parser.AddParsedSubObject(Me.__BuildControllitHead())
             ' Added last so its rules follow the linked stylesheet. Together with !important on
             ' the heights, this keeps the fixed layout from being overridden by the theme file.
-            parser.AddParsedSubObject(styleLiteral)
+            parser.AddParsedSubObject(Me.__BuildControl__control7())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 288, 1117, False})
             Return ctrl
         End Function
@@ -337,10 +331,8 @@ Namespace ASP
         ''' </summary>
         <System.Diagnostics.DebuggerNonUserCodeAttribute()>
         Private Sub __BuildControl__control13(ByVal __ctrl As Telerik.Web.UI.AjaxUpdatedControlsCollection)
-            Dim checkboxUpdate As Telerik.Web.UI.AjaxUpdatedControl = Me.__BuildControl__control14()
-            __ctrl.Add(checkboxUpdate)
-            Dim startButtonUpdate As Telerik.Web.UI.AjaxUpdatedControl = Me.__BuildControl__control15()
-            __ctrl.Add(startButtonUpdate)
+            __ctrl.Add(Me.__BuildControl__control14())
+            __ctrl.Add(Me.__BuildControl__control15())
         End Sub
 
         ''' <summary>
@@ -359,8 +351,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute()>
         Private Sub __BuildControl__control11(ByVal __ctrl As Telerik.Web.UI.AjaxSettingsCollection)
-            Dim setting As Telerik.Web.UI.AjaxSetting = Me.__BuildControl__control12()
-            __ctrl.Add(setting)
+            __ctrl.Add(Me.__BuildControl__control12())
         End Sub
 
         ''' <summary>
@@ -511,9 +502,8 @@ Namespace ASP
             ' Hidden by default. If nothing turns a block on, the page shows only the intro
             ' sentence, the checkbox and the links.
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control19()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control19())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 3667, 2664, False})
             Return ctrl
         End Function
@@ -549,9 +539,8 @@ Namespace ASP
             Me.Build7223 = ctrl
             ctrl.ID = "Build7223"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control21()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control21())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 6355, 659, False})
             Return ctrl
         End Function
@@ -585,9 +574,8 @@ Namespace ASP
             Me.Build7243 = ctrl
             ctrl.ID = "Build7243"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control23()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control23())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 7038, 703, False})
             Return ctrl
         End Function
@@ -628,9 +616,8 @@ Namespace ASP
             Me.Build7393 = ctrl
             ctrl.ID = "Build7393"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control25()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control25())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 7765, 2565, False})
             Return ctrl
         End Function
@@ -670,9 +657,8 @@ Namespace ASP
             Me.Build7580 = ctrl
             ctrl.ID = "Build7580"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control27()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control27())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 10354, 1411, False})
             Return ctrl
         End Function
@@ -709,9 +695,8 @@ Namespace ASP
             Me.Build7721 = ctrl
             ctrl.ID = "Build7721"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control29()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control29())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 11789, 1350, False})
             Return ctrl
         End Function
@@ -749,9 +734,8 @@ Namespace ASP
             Me.Build8000 = ctrl
             ctrl.ID = "Build8000"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control31()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control31())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 13163, 1456, False})
             Return ctrl
         End Function
@@ -785,9 +769,8 @@ Namespace ASP
             Me.Build8165 = ctrl
             ctrl.ID = "Build8165"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control33()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control33())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 14643, 522, False})
             Return ctrl
         End Function
@@ -821,9 +804,8 @@ Namespace ASP
             Me.Build8256 = ctrl
             ctrl.ID = "Build8256"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control35()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control35())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 15189, 653, False})
             Return ctrl
         End Function
@@ -857,9 +839,8 @@ Namespace ASP
             Me.Build8275 = ctrl
             ctrl.ID = "Build8275"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control37()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control37())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 15866, 681, False})
             Return ctrl
         End Function
@@ -894,9 +875,8 @@ Namespace ASP
             Me.Build8411 = ctrl
             ctrl.ID = "Build8411"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control39()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control39())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 16572, 766, False})
             Return ctrl
         End Function
@@ -930,9 +910,8 @@ Namespace ASP
             Me.Build8449 = ctrl
             ctrl.ID = "Build8449"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control41()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control41())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 17362, 651, False})
             Return ctrl
         End Function
@@ -977,9 +956,8 @@ Namespace ASP
             Me.Build8488 = ctrl
             ctrl.ID = "Build8488"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control43()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control43())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 18038, 1775, False})
             Return ctrl
         End Function
@@ -1013,9 +991,8 @@ Namespace ASP
             Me.Build8491 = ctrl
             ctrl.ID = "Build8491"
             ctrl.Visible = False
-            Dim content As System.Web.UI.LiteralControl = Me.__BuildControl__control45()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(content)
+            parser.AddParsedSubObject(Me.__BuildControl__control45())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 19837, 874, False})
             Return ctrl
         End Function
@@ -1076,9 +1053,8 @@ Namespace ASP
             ' The handler text is a bare call with no "return", so the false returned by
             ' Print_Window is not used by this handler.
             ctrl.OnClientClick = "Print_Window()"
-            Dim caption As System.Web.UI.LiteralControl = Me.__BuildControl__control48()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(caption)
+            parser.AddParsedSubObject(Me.__BuildControl__control48())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 20964, 145, False})
             Return ctrl
         End Function
@@ -1112,9 +1088,8 @@ Namespace ASP
             ' Right margin separating the Start link from the Print link that follows it on the
             ' same line.
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-right: 20px;")
-            Dim caption As System.Web.UI.LiteralControl = Me.__BuildControl__control50()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(caption)
+            parser.AddParsedSubObject(Me.__BuildControl__control50())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 21131, 156, False})
             Return ctrl
         End Function
@@ -1144,99 +1119,56 @@ Namespace ASP
             Dim ctrl As System.Web.UI.HtmlControls.HtmlForm = New System.Web.UI.HtmlControls.HtmlForm()
             Me.form1 = ctrl
             ctrl.ID = "form1"
-            Dim literal9 As System.Web.UI.LiteralControl = Me.__BuildControl__control9()
             Dim parser As System.Web.UI.IParserAccessor = ctrl
-            parser.AddParsedSubObject(literal9)
+            parser.AddParsedSubObject(Me.__BuildControl__control9())
             ' Added before the Ajax manager and before any control that posts back. The Ajax
             ' manager and the checkbox's asynchronous postback both depend on a script manager
             ' earlier in the form.
-            Dim scriptManager As Telerik.Web.UI.RadScriptManager = Me.__BuildControlRadScriptManager1()
-            parser.AddParsedSubObject(scriptManager)
-            Dim literal10 As System.Web.UI.LiteralControl = Me.__BuildControl__control10()
-            parser.AddParsedSubObject(literal10)
-            Dim ajaxManager As Telerik.Web.UI.RadAjaxManager = Me.__BuildControlRadAjaxManager1()
-            parser.AddParsedSubObject(ajaxManager)
-            Dim literal16 As System.Web.UI.LiteralControl = Me.__BuildControl__control16()
-            parser.AddParsedSubObject(literal16)
-            Dim logo As System.Web.UI.HtmlControls.HtmlImage = Me.__BuildControlPasswordstateLogo()
-            parser.AddParsedSubObject(logo)
-            Dim literal17 As System.Web.UI.LiteralControl = Me.__BuildControl__control17()
-            parser.AddParsedSubObject(literal17)
-            Dim importantImage As System.Web.UI.WebControls.Image = Me.__BuildControlImage1()
-            parser.AddParsedSubObject(importantImage)
-            Dim literal18 As System.Web.UI.LiteralControl = Me.__BuildControl__control18()
-            parser.AddParsedSubObject(literal18)
+            parser.AddParsedSubObject(Me.__BuildControlRadScriptManager1())
+            parser.AddParsedSubObject(Me.__BuildControl__control10())
+            parser.AddParsedSubObject(Me.__BuildControlRadAjaxManager1())
+            parser.AddParsedSubObject(Me.__BuildControl__control16())
+            parser.AddParsedSubObject(Me.__BuildControlPasswordstateLogo())
+            parser.AddParsedSubObject(Me.__BuildControl__control17())
+            parser.AddParsedSubObject(Me.__BuildControlImage1())
+            parser.AddParsedSubObject(Me.__BuildControl__control18())
             ' Note blocks are added oldest build first, so when several are visible they read in
             ' upgrade order.
-            Dim build7000Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7000()
-            parser.AddParsedSubObject(build7000Div)
-            Dim literal20 As System.Web.UI.LiteralControl = Me.__BuildControl__control20()
-            parser.AddParsedSubObject(literal20)
-            Dim build7223Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7223()
-            parser.AddParsedSubObject(build7223Div)
-            Dim literal22 As System.Web.UI.LiteralControl = Me.__BuildControl__control22()
-            parser.AddParsedSubObject(literal22)
-            Dim build7243Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7243()
-            parser.AddParsedSubObject(build7243Div)
-            Dim literal24 As System.Web.UI.LiteralControl = Me.__BuildControl__control24()
-            parser.AddParsedSubObject(literal24)
-            Dim build7393Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7393()
-            parser.AddParsedSubObject(build7393Div)
-            Dim literal26 As System.Web.UI.LiteralControl = Me.__BuildControl__control26()
-            parser.AddParsedSubObject(literal26)
-            Dim build7580Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7580()
-            parser.AddParsedSubObject(build7580Div)
-            Dim literal28 As System.Web.UI.LiteralControl = Me.__BuildControl__control28()
-            parser.AddParsedSubObject(literal28)
-            Dim build7721Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild7721()
-            parser.AddParsedSubObject(build7721Div)
-            Dim literal30 As System.Web.UI.LiteralControl = Me.__BuildControl__control30()
-            parser.AddParsedSubObject(literal30)
-            Dim build8000Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8000()
-            parser.AddParsedSubObject(build8000Div)
-            Dim literal32 As System.Web.UI.LiteralControl = Me.__BuildControl__control32()
-            parser.AddParsedSubObject(literal32)
-            Dim build8165Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8165()
-            parser.AddParsedSubObject(build8165Div)
-            Dim literal34 As System.Web.UI.LiteralControl = Me.__BuildControl__control34()
-            parser.AddParsedSubObject(literal34)
-            Dim build8256Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8256()
-            parser.AddParsedSubObject(build8256Div)
-            Dim literal36 As System.Web.UI.LiteralControl = Me.__BuildControl__control36()
-            parser.AddParsedSubObject(literal36)
-            Dim build8275Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8275()
-            parser.AddParsedSubObject(build8275Div)
-            Dim literal38 As System.Web.UI.LiteralControl = Me.__BuildControl__control38()
-            parser.AddParsedSubObject(literal38)
-            Dim build8411Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8411()
-            parser.AddParsedSubObject(build8411Div)
-            Dim literal40 As System.Web.UI.LiteralControl = Me.__BuildControl__control40()
-            parser.AddParsedSubObject(literal40)
-            Dim build8449Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8449()
-            parser.AddParsedSubObject(build8449Div)
-            Dim literal42 As System.Web.UI.LiteralControl = Me.__BuildControl__control42()
-            parser.AddParsedSubObject(literal42)
-            Dim build8488Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8488()
-            parser.AddParsedSubObject(build8488Div)
-            Dim literal44 As System.Web.UI.LiteralControl = Me.__BuildControl__control44()
-            parser.AddParsedSubObject(literal44)
-            Dim build8491Div As System.Web.UI.HtmlControls.HtmlGenericControl = Me.__BuildControlBuild8491()
-            parser.AddParsedSubObject(build8491Div)
-            Dim literal46 As System.Web.UI.LiteralControl = Me.__BuildControl__control46()
-            parser.AddParsedSubObject(literal46)
+            parser.AddParsedSubObject(Me.__BuildControlBuild7000())
+            parser.AddParsedSubObject(Me.__BuildControl__control20())
+            parser.AddParsedSubObject(Me.__BuildControlBuild7223())
+            parser.AddParsedSubObject(Me.__BuildControl__control22())
+            parser.AddParsedSubObject(Me.__BuildControlBuild7243())
+            parser.AddParsedSubObject(Me.__BuildControl__control24())
+            parser.AddParsedSubObject(Me.__BuildControlBuild7393())
+            parser.AddParsedSubObject(Me.__BuildControl__control26())
+            parser.AddParsedSubObject(Me.__BuildControlBuild7580())
+            parser.AddParsedSubObject(Me.__BuildControl__control28())
+            parser.AddParsedSubObject(Me.__BuildControlBuild7721())
+            parser.AddParsedSubObject(Me.__BuildControl__control30())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8000())
+            parser.AddParsedSubObject(Me.__BuildControl__control32())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8165())
+            parser.AddParsedSubObject(Me.__BuildControl__control34())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8256())
+            parser.AddParsedSubObject(Me.__BuildControl__control36())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8275())
+            parser.AddParsedSubObject(Me.__BuildControl__control38())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8411())
+            parser.AddParsedSubObject(Me.__BuildControl__control40())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8449())
+            parser.AddParsedSubObject(Me.__BuildControl__control42())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8488())
+            parser.AddParsedSubObject(Me.__BuildControl__control44())
+            parser.AddParsedSubObject(Me.__BuildControlBuild8491())
+            parser.AddParsedSubObject(Me.__BuildControl__control46())
             ' The checkbox follows all notes so it reads as confirming everything above it.
-            Dim agreeCheckbox As System.Web.UI.WebControls.CheckBox = Me.__BuildControlIAgreeCheckbox()
-            parser.AddParsedSubObject(agreeCheckbox)
-            Dim literal47 As System.Web.UI.LiteralControl = Me.__BuildControl__control47()
-            parser.AddParsedSubObject(literal47)
-            Dim printLink As System.Web.UI.WebControls.LinkButton = Me.__BuildControlPrintButton()
-            parser.AddParsedSubObject(printLink)
-            Dim literal49 As System.Web.UI.LiteralControl = Me.__BuildControl__control49()
-            parser.AddParsedSubObject(literal49)
-            Dim startLink As System.Web.UI.WebControls.LinkButton = Me.__BuildControlStartButton()
-            parser.AddParsedSubObject(startLink)
-            Dim literal51 As System.Web.UI.LiteralControl = Me.__BuildControl__control51()
-            parser.AddParsedSubObject(literal51)
+            parser.AddParsedSubObject(Me.__BuildControlIAgreeCheckbox())
+            parser.AddParsedSubObject(Me.__BuildControl__control47())
+            parser.AddParsedSubObject(Me.__BuildControlPrintButton())
+            parser.AddParsedSubObject(Me.__BuildControl__control49())
+            parser.AddParsedSubObject(Me.__BuildControlStartButton())
+            parser.AddParsedSubObject(Me.__BuildControl__control51())
             Me.__PageInspector_SetTraceData(New Object() {ctrl, Nothing, 1415, 20005, False})
             Return ctrl
         End Function
@@ -1262,17 +1194,12 @@ Namespace ASP
             ' Culture is set before the first control is built, so anything built below that is
             ' culture-sensitive sees the request's culture.
             Me.InitializeCulture()
-            Dim docLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control2()
             Dim parser As System.Web.UI.IParserAccessor = __ctrl
-            parser.AddParsedSubObject(docLiteral)
-            Dim head As System.Web.UI.HtmlControls.HtmlHead = Me.__BuildControlHead1()
-            parser.AddParsedSubObject(head)
-            Dim bodyLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control8()
-            parser.AddParsedSubObject(bodyLiteral)
-            Dim form As System.Web.UI.HtmlControls.HtmlForm = Me.__BuildControlform1()
-            parser.AddParsedSubObject(form)
-            Dim endLiteral As System.Web.UI.LiteralControl = Me.__BuildControl__control52()
-            parser.AddParsedSubObject(endLiteral)
+            parser.AddParsedSubObject(Me.__BuildControl__control2())
+            parser.AddParsedSubObject(Me.__BuildControlHead1())
+            parser.AddParsedSubObject(Me.__BuildControl__control8())
+            parser.AddParsedSubObject(Me.__BuildControlform1())
+            parser.AddParsedSubObject(Me.__BuildControl__control52())
         End Sub
 
         ''' <summary>
