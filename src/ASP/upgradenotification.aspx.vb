@@ -378,7 +378,7 @@ Namespace ASP
 
         <System.Diagnostics.DebuggerNonUserCodeAttribute()>
         Private Function __BuildControl__control16() As System.Web.UI.LiteralControl
-            ' Opens four divs (outer, wrapper, header and, in the next literal, content and page
+            ' Opens three divs (outer, wrapper and header; the next literal opens content and page
             ' container) plus the header table and the home link. The literal after the logo and
             ' the closing literal at the end of the form must keep these balanced.
             Dim ctrl As System.Web.UI.LiteralControl = New System.Web.UI.LiteralControl(vbCrLf &
@@ -1085,8 +1085,7 @@ Namespace ASP
             ctrl.ID = "StartButton"
             ctrl.CssClass = "stLink2"
             ctrl.CausesValidation = False
-            ' Right margin separating the Start link from the Print link that follows it on the
-            ' same line.
+            ' Right margin after the Start link, which follows the Print link on the same line.
             CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "margin-right: 20px;")
             Dim parser As System.Web.UI.IParserAccessor = ctrl
             parser.AddParsedSubObject(Me.__BuildControl__control50())
